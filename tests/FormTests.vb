@@ -1,0 +1,77 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' Form1 as the program shows it: controls found by name, clicks by PerformClick.
+Public Class FormTests
+
+    Friend Shared Function Shown() As Form1
+        Dim form As New Form1
+        form.Show()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    ' Clicks the named button; a message box titled "Attenzione" that the click opens is closed,
+    ' and True tells that one opened.
+    Friend Shared Function Click(form As Form, name As String) As Boolean
+        Dim seen As Boolean = False
+        Using timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each f As Form In Application.OpenForms
+                        If f.Text = "Attenzione" Then
+                            seen = True
+                            f.Close()
+                            Exit For
+                        End If
+                    Next
+                End Sub
+            timer.Start()
+            CType(form.Controls(name), Button).PerformClick()
+        End Using
+        Return seen
+    End Function
+
+    ' Pumps the window's events until the check holds, for ten seconds at most.
+    Friend Shared Function WaitFor(check As Func(Of Boolean)) As Boolean
+        Dim limit As Date = Date.Now.AddSeconds(10)
+        Do Until check() OrElse Date.Now > limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Return check()
+    End Function
+
+    <Fact>
+    Public Sub StartShowsNotConnectedInRed()
+        Using form As Form1 = Shown()
+            Dim label As Control = form.Controls("lConnessione")
+            Assert.Equal("Non connesso", label.Text)
+            Assert.Equal(Color.Red, label.ForeColor)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PortListOffersCom1ToCom10AndBlocksTyping()
+        Using form As Form1 = Shown()
+            Dim combo As ComboBox = CType(form.Controls("comboPorteSeriali"), ComboBox)
+            Dim expected As String() = Enumerable.Range(1, 10).Select(Function(i) "COM" & i).ToArray()
+            For opening As Integer = 1 To 2
+                combo.DroppedDown = True
+                Application.DoEvents()
+                combo.DroppedDown = False
+                Assert.Equal(expected, combo.Items.Cast(Of String)())
+            Next
+            Dim key As New KeyPressEventArgs("x"c)
+            GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(combo, {key})
+            Assert.True(key.Handled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConnectWithNoPortAsksForOne()
+        Using form As Form1 = Shown()
+            Assert.True(Click(form, "bConnetti"))
+            Assert.Equal("Non connesso", form.Controls("lConnessione").Text)
+        End Using
+    End Sub
+End Class
