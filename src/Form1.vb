@@ -102,7 +102,7 @@ Public Class Form1
         Porta.Write("OFF#OFF")
         lD12.BackColor = Color.White
         lD13.BackColor = Color.White
-        lLedRosso.Text = ""
+        lLedVerde.Text = ""
         lLedRosso.Text = ""
         Porta.Close()
         Application.Exit()
