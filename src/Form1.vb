@@ -35,6 +35,8 @@ Public Class Form1
             MessageBox.Show("Selezionare la porta", "Attenzione")
             Exit Sub
         End If
+        ' The port name cannot change while the port is open: a second click leaves it as it is.
+        If Porta.IsOpen Then Exit Sub
         Porta.PortName = comboPorteSeriali.Text
         'E come baudRate lasciamo quello predefinito di 9600 !
         Try
@@ -67,6 +69,8 @@ Public Class Form1
 
             End If
         Catch ex As Exception
+            ' A read cut short by Chiudi, or a window already closed, is no error.
+            If Not Porta.IsOpen OrElse Not IsHandleCreated Then Exit Sub
             MessageBox.Show(ex.ToString, "Attenzione")
             Application.Restart()
         End Try

@@ -38,7 +38,7 @@ Namespace IO.Ports
                     ' read it.
                     RaiseEvent DataReceived(Me, Nothing)
                 Loop
-            Catch ex As Exception When TypeOf ex Is System.IO.IOException OrElse TypeOf ex Is ObjectDisposedException
+            Catch ex As Exception When TypeOf ex Is System.IO.IOException OrElse TypeOf ex Is ObjectDisposedException OrElse Not IsOpen
                 ' The port was closed, or the board's end went away.
             End Try
         End Sub

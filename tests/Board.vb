@@ -33,8 +33,8 @@ Friend Class Board
         End Get
     End Property
 
-    Sub Send(line As String)
-        processo.StandardInput.Write(line & vbLf)
+    Sub Send(line As String, Optional ending As String = vbLf)
+        processo.StandardInput.Write(line & ending)
         processo.StandardInput.Flush()
     End Sub
 

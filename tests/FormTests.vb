@@ -31,9 +31,9 @@ Public Class FormTests
         Return seen
     End Function
 
-    ' Pumps the window's events until the check holds, for ten seconds at most.
-    Friend Shared Function WaitFor(check As Func(Of Boolean)) As Boolean
-        Dim limit As Date = Date.Now.AddSeconds(10)
+    ' Pumps the window's events until the check holds, for ten seconds at most by default.
+    Friend Shared Function WaitFor(check As Func(Of Boolean), Optional seconds As Integer = 10) As Boolean
+        Dim limit As Date = Date.Now.AddSeconds(seconds)
         Do Until check() OrElse Date.Now > limit
             Application.DoEvents()
             Threading.Thread.Sleep(20)

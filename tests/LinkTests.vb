@@ -18,6 +18,9 @@ Public Class LinkTests
             Assert.False(Connect(form, "COM3"))
             Assert.Equal("Connesso con la Porta COM3 a 9600 baud", label.Text)
             Assert.Equal(Color.Blue, label.ForeColor)
+            ' A second Connetti before the first reading leaves the open port as it is.
+            Assert.False(Connect(form, "COM3"))
+            Assert.Equal("Connesso con la Porta COM3 a 9600 baud", label.Text)
         End Using
     End Sub
 
@@ -64,6 +67,33 @@ Public Class LinkTests
             Assert.True(FormTests.WaitFor(Function() board.Received = "ON#OFFON#ONOFF#OFF"))
             Assert.Equal("", verde.Text)
             Assert.Equal("", rosso.Text)
+        End Using
+    End Sub
+
+    ' A line that comes while the port or the window closes opens no error box.
+    <Fact>
+    Public Sub ClosingWhileALineComesInShowsNoError()
+        ' Closes an error box, so that a failing run still ends; True when there was one.
+        Dim errorShown As Func(Of Boolean) =
+            Function()
+                Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = "Attenzione")
+                box?.Close()
+                Return box IsNot Nothing
+            End Function
+        Using board As New Board("COM3"), form As Form1 = FormTests.Shown()
+            Connect(form, "COM3")
+            ' Half a line, so that the program waits for the rest while Chiudi closes the port.
+            board.Send("23#4", "")
+            Threading.Thread.Sleep(500)
+            FormTests.Click(form, "bChiudi")
+            board.Send("80#Arduino")
+            Assert.False(FormTests.WaitFor(errorShown, 1))
+        End Using
+        Using board As New Board("COM3"), form As Form1 = FormTests.Shown()
+            Connect(form, "COM3")
+            form.Close()
+            board.Send("23#480#Arduino")
+            Assert.False(FormTests.WaitFor(errorShown, 1))
         End Using
     End Sub
 End Class
