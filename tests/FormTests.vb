@@ -10,21 +10,19 @@ Public Class FormTests
         Return form
     End Function
 
-    ' Clicks the named button; a message box titled "Attenzione" that the click opens is closed,
-    ' and True tells that one opened.
+    ' Closes an open message box titled "Attenzione"; True when there was one.
+    Friend Shared Function CloseMessageBox() As Boolean
+        Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = "Attenzione")
+        box?.Close()
+        Return box IsNot Nothing
+    End Function
+
+    ' Clicks the named button; a message box that the click opens is closed, and True tells that
+    ' one opened.
     Friend Shared Function Click(form As Form, name As String) As Boolean
         Dim seen As Boolean = False
         Using timer As New Timer With {.Interval = 100}
-            AddHandler timer.Tick,
-                Sub()
-                    For Each f As Form In Application.OpenForms
-                        If f.Text = "Attenzione" Then
-                            seen = True
-                            f.Close()
-                            Exit For
-                        End If
-                    Next
-                End Sub
+            AddHandler timer.Tick, Sub() seen = CloseMessageBox() OrElse seen
             timer.Start()
             CType(form.Controls(name), Button).PerformClick()
         End Using

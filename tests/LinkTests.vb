@@ -70,16 +70,10 @@ Public Class LinkTests
         End Using
     End Sub
 
-    ' A line that comes while the port or the window closes opens no error box.
+    ' A line that comes while the port or the window closes opens no error box (one that opens is
+    ' closed, so that a failing run still ends).
     <Fact>
     Public Sub ClosingWhileALineComesInShowsNoError()
-        ' Closes an error box, so that a failing run still ends; True when there was one.
-        Dim errorShown As Func(Of Boolean) =
-            Function()
-                Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = "Attenzione")
-                box?.Close()
-                Return box IsNot Nothing
-            End Function
         Using board As New Board("COM3"), form As Form1 = FormTests.Shown()
             Connect(form, "COM3")
             ' Half a line, so that the program waits for the rest while Chiudi closes the port.
@@ -87,13 +81,13 @@ Public Class LinkTests
             Threading.Thread.Sleep(500)
             FormTests.Click(form, "bChiudi")
             board.Send("80#Arduino")
-            Assert.False(FormTests.WaitFor(errorShown, 1))
+            Assert.False(FormTests.WaitFor(AddressOf FormTests.CloseMessageBox, 1))
         End Using
         Using board As New Board("COM3"), form As Form1 = FormTests.Shown()
             Connect(form, "COM3")
             form.Close()
             board.Send("23#480#Arduino")
-            Assert.False(FormTests.WaitFor(errorShown, 1))
+            Assert.False(FormTests.WaitFor(AddressOf FormTests.CloseMessageBox, 1))
         End Using
     End Sub
 End Class
