@@ -79,13 +79,11 @@ Public Class Form1
     Private Sub ElaboraDatiLetti(ByVal s As String)
         ' Only lines holding "Arduino" count as readings and lock the connect controls.
         If s.Contains("Arduino") Then
-            Dim Valori(3) As String
+            Dim Valori() As String
             ' Field 0 goes to temperature and field 1 to light, so a line needs at least two
             ' '#'-separated fields; "23#480#Arduino" shows 23 and 480.
-            Valori = s.Split(CChar("#"))
+            Valori = s.Split("#"c)
             lArduino.Text = "Comunicazione con Arduino Ok"
-            bConnetti.Enabled = False
-            comboPorteSeriali.Enabled = False
             bConnetti.Enabled = False
             comboPorteSeriali.Enabled = False
             lTemperatura.Text = Valori(0)
